@@ -9,8 +9,8 @@ Public Class CashFlowStatementEntity
     ''' Arguments are stored as given, with no conversion. The cumulative amounts come before the
     ''' current and previous period amounts in the parameter list, unlike the field order.
     ''' </summary>
-    Sub New(ByVal _ID, ByVal _Item As String, ByVal _Code As String, ByVal _Note As String, _
-            ByVal _Expression As String, ByVal _Property As String, ByVal _Print, ByVal _FontStyle, ByVal _CumulateCurrentPeriod As String, ByVal _CumulatePreviousPeriod, ByVal _CurrentPeriod, ByVal _PreviousPeriod)
+    Sub New(ByVal _ID As Object, ByVal _Item As String, ByVal _Code As String, ByVal _Note As String, _
+            ByVal _Expression As String, ByVal _Property As String, ByVal _Print As Object, ByVal _FontStyle As Object, ByVal _CumulateCurrentPeriod As String, ByVal _CumulatePreviousPeriod As Object, ByVal _CurrentPeriod As Object, ByVal _PreviousPeriod As Object)
         Me.m_ID = _ID
         Me.m_Item = _Item
         Me.m_Code = _Code

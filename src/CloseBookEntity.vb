@@ -8,7 +8,7 @@ Public Class CloseBookEntity
     ''' _month is untyped to match the Object Month property. Year and status are converted to
     ''' Integer and Boolean.
     ''' </summary>
-    Sub New(ByVal _month, ByVal _year As Integer, ByVal _status As Boolean)
+    Sub New(ByVal _month As Object, ByVal _year As Integer, ByVal _status As Boolean)
         Me.Month = _month
         Me.Year = _year
         Me.Status = _status

@@ -21,12 +21,12 @@ Public Class DeferredExpenseEntity
                        ByVal _description As String, _
                        ByVal _generateDate As Date, _
                        ByVal _apportionDate As Date, _
-                       ByVal _apportionPeriodNumber, _
-                       ByVal _orgCost, _
-                       ByVal _openApp, _
+                       ByVal _apportionPeriodNumber As Object, _
+                       ByVal _orgCost As Object, _
+                       ByVal _openApp As Object, _
                        ByVal _userID As String, _
                        ByVal _updateTime As Date, _
-                       ByVal _hideYear)
+                       ByVal _hideYear As Object)
             Me._ID = _ID
             Me._name = _name
             Me._name2 = _name2

@@ -23,8 +23,8 @@ Public Class FinancialInterpretationEntity
     Sub New()
     End Sub
     Sub New(ByVal _ID As Integer, ByVal _item As String, ByVal _description As String, ByVal _code As String, _
-            ByVal _expression As String, ByVal _property As String, ByVal _print As Boolean, ByVal _fontStyle, ByVal _mark As String, _
-            ByVal _group, ByVal _header As String)
+            ByVal _expression As String, ByVal _property As String, ByVal _print As Boolean, ByVal _fontStyle As Object, ByVal _mark As String, _
+            ByVal _group As Object, ByVal _header As String)
         ' The parameters share the field names, so Me. is required. Without it each line would
         ' assign the parameter to itself and leave the field unset.
         Me._ID = _ID

@@ -98,7 +98,7 @@ Public Class ForeignExchangeEntity
     ''' The parameters share the field names, so Me. is what makes each assignment reach the
     ''' field. Callers pass UserID before UpdateTime.
     ''' </summary>
-    Sub New(ByVal _currencyID As String, ByVal _year As Integer, ByVal _month As Integer, ByVal _exrate, _
+    Sub New(ByVal _currencyID As String, ByVal _year As Integer, ByVal _month As Integer, ByVal _exrate As Object, _
             ByVal _note As String, ByVal _userID As String, ByVal _updateTime As DateTime)
 
         Me._currencyID = _currencyID

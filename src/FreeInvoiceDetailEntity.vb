@@ -206,8 +206,8 @@ Public Class FreeInvoiceDetailEntity
     ''' and tax parameters are untyped and accept any value with no conversion.
     ''' </summary>
     Sub New(ByVal _ID As String, ByVal _freeInvoiceID As String, ByVal _description As String, _
-        ByVal _alterProName As String, ByVal _amount, ByVal _amount2, ByVal _taxRate, ByVal _taxAmount, _
-        ByVal _taxAmount2, ByVal _debitAccount As String, ByVal _debitDetail1 As String, ByVal _debitDetail2 As String, _
+        ByVal _alterProName As String, ByVal _amount As Object, ByVal _amount2 As Object, ByVal _taxRate As Object, ByVal _taxAmount As Object, _
+        ByVal _taxAmount2 As Object, ByVal _debitAccount As String, ByVal _debitDetail1 As String, ByVal _debitDetail2 As String, _
         ByVal _creditAccount As String, ByVal _creditDetail1 As String, ByVal _creditDetail2 As String, _
         ByVal _updateTime As DateTime, ByVal _userID As String)
         Me._ID = _ID
