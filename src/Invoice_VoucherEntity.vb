@@ -42,7 +42,7 @@ Public Class Invoice_VoucherEntity
         ' conversion.
         _PrintNumber = IIf(IsDBNull(dr.Item(g.ar(1581555686))), Nothing, dr.Item(g.ar(1581555686)))
         _IsCancel = IIf(IsDBNull(dr.Item(g.ar(1581555208))), Nothing, dr.Item(g.ar(1581555208)))
-        _IsCancel = IIf(IsDBNull(dr.Item(g.ar(1581555207))), Nothing, dr.Item(g.ar(1581555207)))
+        _TaxRateID = IIf(IsDBNull(dr.Item(g.ar(1581555207))), Nothing, dr.Item(g.ar(1581555207)))
         _UserID = IIf(IsDBNull(dr.Item(g.ar(1581549819))), Nothing, dr.Item(g.ar(1581549819)))
         _UpdateTime = IIf(IsDBNull(dr.Item(g.ar(1581549770))), Nothing, dr.Item(g.ar(1581549770)))
     End Sub
@@ -55,7 +55,7 @@ Public Class Invoice_VoucherEntity
         _Type = IIf(IsDBNull(dr.Item(g.ar(1581555691))), Nothing, dr.Item(g.ar(1581555691)))
         _PrintNumber = IIf(IsDBNull(dr.Item(g.ar(1581555686))), Nothing, dr.Item(g.ar(1581555686)))
         _IsCancel = IIf(IsDBNull(dr.Item(g.ar(1581555208))), Nothing, dr.Item(g.ar(1581555208)))
-        _IsCancel = IIf(IsDBNull(dr.Item(g.ar(1581555207))), Nothing, dr.Item(g.ar(1581555207)))
+        _TaxRateID = IIf(IsDBNull(dr.Item(g.ar(1581555207))), Nothing, dr.Item(g.ar(1581555207)))
         _UserID = IIf(IsDBNull(dr.Item(g.ar(1581549819))), Nothing, dr.Item(g.ar(1581549819)))
         _UpdateTime = IIf(IsDBNull(dr.Item(g.ar(1581549770))), Nothing, dr.Item(g.ar(1581549770)))
     End Sub

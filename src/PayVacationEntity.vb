@@ -45,8 +45,8 @@ Partial Public Class PayVacationEntity
         ' IIf evaluates both branches, so each column is read even when null, and a missing column
         ' name throws. DBNull becomes Nothing.
         Me._ID = IIf(IsDBNull(dr(FN_ID)), Nothing, dr(FN_ID))
-        Me._Year = IIf(IsDBNull(dr(FN_Month)), Nothing, dr(FN_Month))
-        Me._EmployeeID = IIf(IsDBNull(dr(FN_Year)), Nothing, dr(FN_Year))
+        Me._Year = IIf(IsDBNull(dr(FN_Year)), Nothing, dr(FN_Year))
+        Me._EmployeeID = IIf(IsDBNull(dr(FN_EmployeeID)), Nothing, dr(FN_EmployeeID))
         Me._Note = IIf(IsDBNull(dr(FN_Note)), Nothing, dr(FN_Note))
         Me._PositionName = IIf(IsDBNull(dr(FN_PositionName)), Nothing, dr(FN_PositionName))
         ' QuantityDay and Amount stay typed as Object, so a null column leaves Nothing and callers
@@ -67,8 +67,8 @@ Partial Public Class PayVacationEntity
     ''' </summary>
     Public Sub New(ByVal dr As System.Data.DataRowView)
         Me._ID = IIf(IsDBNull(dr(FN_ID)), Nothing, dr(FN_ID))
-        Me._Year = IIf(IsDBNull(dr(FN_Month)), Nothing, dr(FN_Month))
-        Me._EmployeeID = IIf(IsDBNull(dr(FN_Year)), Nothing, dr(FN_Year))
+        Me._Year = IIf(IsDBNull(dr(FN_Year)), Nothing, dr(FN_Year))
+        Me._EmployeeID = IIf(IsDBNull(dr(FN_EmployeeID)), Nothing, dr(FN_EmployeeID))
         Me._Note = IIf(IsDBNull(dr(FN_Note)), Nothing, dr(FN_Note))
         Me._PositionName = IIf(IsDBNull(dr(FN_PositionName)), Nothing, dr(FN_PositionName))
         Me._QuantityDay = IIf(IsDBNull(dr(FN_QuantityDay)), Nothing, dr(FN_QuantityDay))
