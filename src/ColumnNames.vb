@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Column names that the entity classes read their rows by. Each constant holds the column of the
-''' field it fills, spelled as the property that the field backs; the SQLEQ names, netQVDTKN, TAx
-''' and nets are generated names and hold their own names.
+''' field it fills, spelled as the property that the field backs. The FieldName members, and the
+''' generated names of SQLEQ, netQVDTKN, TAx and nets, hold their own names.
 ''' </summary>
 Namespace Util
     Public Class Libs
