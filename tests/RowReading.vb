@@ -7,18 +7,16 @@ Friend Module RowReading
     ''' hold a different value in every column, typed as the property it fills, builds T from the
     ''' first row through its DataRow constructor and from the second through its DataRowView
     ''' constructor (the DataRow one again where T has none), and checks that every property holds
-    ''' its own column's value. A property written "Name:Type" takes a column of that type.
+    ''' its own column's value.
     ''' </summary>
     Sub AssertReads(Of T)(ParamArray pairs() As String)
         Dim table As New DataTable()
         Dim props As New List(Of PropertyInfo)
         For i = 0 To pairs.Length - 1 Step 2
-            Dim spec = pairs(i + 1).Split(":"c)
-            Dim prop = GetType(T).GetProperty(spec(0), BindingFlags.IgnoreCase Or BindingFlags.Public Or BindingFlags.Instance)
-            Assert.True(prop IsNot Nothing, GetType(T).Name & " has no property " & spec(0))
+            Dim prop = GetType(T).GetProperty(pairs(i + 1), BindingFlags.IgnoreCase Or BindingFlags.Public Or BindingFlags.Instance)
+            Assert.True(prop IsNot Nothing, GetType(T).Name & " has no property " & pairs(i + 1))
             props.Add(prop)
-            Dim type = If(spec.Length > 1, System.Type.GetType("System." & spec(1)), prop.PropertyType)
-            table.Columns.Add(pairs(i), If(type Is GetType(Object), GetType(Integer), type))
+            table.Columns.Add(pairs(i), If(prop.PropertyType Is GetType(Object), GetType(Integer), prop.PropertyType))
         Next
         For r = 0 To 1
             Dim row = table.NewRow()
@@ -32,9 +30,9 @@ Friend Module RowReading
             Dim source As Object = If(r = 1 AndAlso byView, CObj(table.DefaultView(r)), table.Rows(r))
             Dim entity = Activator.CreateInstance(GetType(T), source)
             For c = 0 To props.Count - 1
-                Assert.True(Text(table.Rows(r)(c)) = Text(props(c).GetValue(entity)),
-                            String.Format("{0}.{1} from column {2} via {3}: {4} <> {5}", GetType(T).Name, props(c).Name,
-                                          table.Columns(c).ColumnName, source.GetType().Name, Text(table.Rows(r)(c)), Text(props(c).GetValue(entity))))
+                Dim expected = Text(table.Rows(r)(c)), actual = Text(props(c).GetValue(entity))
+                Assert.True(expected = actual, String.Format("{0}.{1} from column {2} via {3}: {4} <> {5}", GetType(T).Name,
+                                                             props(c).Name, table.Columns(c).ColumnName, source.GetType().Name, expected, actual))
             Next
         Next
     End Sub

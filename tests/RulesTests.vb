@@ -34,29 +34,33 @@ Public Class RulesTests
 
     <Fact>
     Public Sub RowsThatDoNotFitThrow()
-        Dim table As New DataTable()
-        For Each column In {"Item_ID", "Parent_ID", "Form_ID", "Prompt", "Prompt2", "Picture", "Command", "Type", "Order_Display", "Action_Value"}
-            table.Columns.Add(column)
-        Next
-        table.Rows.Add("M1", Nothing, "F1", "Open", "Open", Nothing, "open", 1, 2, 3)
-        Assert.Throws(Of ArgumentException)(Function() New MenuEntity(table.Rows(0)))
-        table.Columns.Add("Limit")
+        Dim table = MenuTable()
         table.Rows(0)("Order_Display") = "first"
         Assert.Throws(Of InvalidCastException)(Function() New MenuEntity(table.Rows(0)))
+        table.Columns.Remove("Item_ID")
+        Assert.Throws(Of ArgumentException)(Function() New MenuEntity(table.Rows(0)))
     End Sub
 
     <Fact>
     Public Sub MenuActionValueReadsBackAsAnInteger()
-        Dim table As New DataTable()
-        For Each column In {"Item_ID", "Parent_ID", "Form_ID", "Prompt", "Prompt2", "Picture", "Command", "Type", "Order_Display", "Action_Value", "Limit"}
-            table.Columns.Add(column)
-        Next
-        table.Rows.Add("M1", Nothing, "F1", "Open", "Open", Nothing, "open", "1", "2", "7", "True")
+        Dim table = MenuTable()
         For Each menu In {New MenuEntity(table.Rows(0)), New MenuEntity(table.DefaultView(0))}
             Assert.IsType(Of Integer)(menu.actionValue)
             Assert.Equal(7, menu.actionValue)
         Next
     End Sub
+
+    ''' <summary>
+    ''' One menu row in text columns, as a menu table is read.
+    ''' </summary>
+    Private Function MenuTable() As DataTable
+        Dim table As New DataTable()
+        For Each column In {"Item_ID", "Parent_ID", "Form_ID", "Prompt", "Prompt2", "Picture", "Command", "Type", "Order_Display", "Action_Value", "Limit"}
+            table.Columns.Add(column)
+        Next
+        table.Rows.Add("M1", Nothing, "F1", "Open", "Open", Nothing, "open", "1", "2", "7", "True")
+        Return table
+    End Function
 
     <Fact>
     Public Sub ControlTextReSetClearsToNothing()
