@@ -10,7 +10,7 @@ Public Class CashFlowStatementEntity
     ''' current and previous period amounts in the parameter list, unlike the field order.
     ''' </summary>
     Sub New(ByVal _ID As Object, ByVal _Item As String, ByVal _Code As String, ByVal _Note As String, _
-            ByVal _Expression As String, ByVal _Property As String, ByVal _Print As Object, ByVal _FontStyle As Object, ByVal _CumulateCurrentPeriod As String, ByVal _CumulatePreviousPeriod As Object, ByVal _CurrentPeriod As Object, ByVal _PreviousPeriod As Object)
+            ByVal _Expression As String, ByVal _Property As String, ByVal _Print As Object, ByVal _FontStyle As Object, ByVal _CumulateCurrentPeriod As Object, ByVal _CumulatePreviousPeriod As Object, ByVal _CurrentPeriod As Object, ByVal _PreviousPeriod As Object)
         Me.m_ID = _ID
         Me.m_Item = _Item
         Me.m_Code = _Code
@@ -128,24 +128,17 @@ Public Class CashFlowStatementEntity
         End Set
     End Property
 
-    ''' <summary>
-    ''' The field is Object but the property is String. Reading converts the stored value to text,
-    ''' so a numeric amount comes back as a string, while Nothing stays Nothing.
-    ''' </summary>
     Private m_CumulateCurrentPeriod
-    Public Property CumulateCurrentPeriod() As String
+    Public Property CumulateCurrentPeriod() As Object
         Get
             Return Me.m_CumulateCurrentPeriod
         End Get
-        Set(ByVal Value As String)
+        Set(ByVal Value As Object)
             Me.m_CumulateCurrentPeriod = Value
         End Set
     End Property
 
     Private m_CumulatePreviousPeriod
-    ''' <summary>
-    ''' Unlike CumulateCurrentPeriod, this amount is returned with its original type.
-    ''' </summary>
     Public Property CumulatePreviousPeriod() As Object
         Get
             Return Me.m_CumulatePreviousPeriod

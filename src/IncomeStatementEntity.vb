@@ -21,11 +21,10 @@ Public Class IncomeStatementEntity
 
     End Sub
     ''' <summary>
-    ''' Values are stored as given. CumulateCurrentPeriod is taken as a String, so a numeric amount
-    ''' passed here is held and returned as text, not as a number.
+    ''' Values are stored as given.
     ''' </summary>
     Public Sub New(ByVal _ID As Object, ByVal _Item As String, ByVal _Code As String, ByVal _Note As String, ByVal _Expression As String, ByVal _Property As String, ByVal _Print As Object, ByVal _FontStyle As Object _
-, ByVal _CumulateCurrentPeriod As String, ByVal _CumulatePreviousPeriod As Object, ByVal _CurrentPeriod As Object, ByVal _PreviousPeriod As Object)
+, ByVal _CumulateCurrentPeriod As Object, ByVal _CumulatePreviousPeriod As Object, ByVal _CurrentPeriod As Object, ByVal _PreviousPeriod As Object)
         Me._ID = _ID
         Me._Item = _Item
         Me._Code = _Code
@@ -131,15 +130,11 @@ Public Class IncomeStatementEntity
             Me._FontStyle = Value
         End Set
     End Property
-    ''' <summary>
-    ''' The type is String while the backing field is Object. A numeric value read from the database
-    ''' comes back converted to text.
-    ''' </summary>
-    Public Property CumulateCurrentPeriod() As String
+    Public Property CumulateCurrentPeriod() As Object
         Get
             Return Me._CumulateCurrentPeriod
         End Get
-        Set(ByVal Value As String)
+        Set(ByVal Value As Object)
             Me._CumulateCurrentPeriod = Value
         End Set
     End Property
