@@ -9,10 +9,6 @@ Public Class RightEntity
     Private _isEdit As Boolean = False
     Private _isPrint As Boolean = False
     Private _Value As Integer
-    ''' <summary>
-    ''' These weights must match the literals 1, 2, 4 and 8 in the decoding constructor, or the
-    ''' flags and the weights will disagree.
-    ''' </summary>
     Private _AddValue As Integer = 1
     Private _DeleteValue As Integer = 2
     Private _EditValue As Integer = 4
@@ -38,24 +34,23 @@ Public Class RightEntity
     ''' A value of zero or less skips the loop and leaves all four flags False.
     ''' </summary>
     Public Sub New(ByVal value As Integer)
-        Dim tmp As Integer = value
-        ' Subtracts greedily from the largest weight. Each pass lowers tmp by at least 1, so the
+        ' Subtracts greedily from the largest weight. Each pass lowers value by at least 1, so the
         ' loop always ends. For example, 13 sets Print (5 left), then Edit (1 left), then Add,
         ' since 13 = 8 + 4 + 1. Above 15 the surplus falls into the Print branch again: 20 gives
         ' 12, then 4, which sets only Print and Edit.
-        Do While tmp > 0
-            If tmp >= 8 Then
+        Do While value > 0
+            If value >= _PrintValue Then
                 _isPrint = True
-                tmp = tmp - 8
-            ElseIf tmp >= 4 Then
+                value = value - _PrintValue
+            ElseIf value >= _EditValue Then
                 _isEdit = True
-                tmp = tmp - 4
-            ElseIf tmp >= 2 Then
+                value = value - _EditValue
+            ElseIf value >= _DeleteValue Then
                 _isDelete = True
-                tmp = tmp - 2
-            ElseIf tmp = 1 Then
+                value = value - _DeleteValue
+            ElseIf value = _AddValue Then
                 _isAdd = True
-                tmp = 0
+                value = 0
             End If
         Loop
     End Sub

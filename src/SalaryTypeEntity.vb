@@ -22,7 +22,7 @@ Public Class SalaryTypeEntity
     Private _H6 As Object
     Private _H7 As Object
 
-    ' Constrictor
+    ' Constructor
     Public Sub New()
 
     End Sub
